@@ -142,6 +142,7 @@ ErrorTrap:
         Exit Sub
 
 ErrorTrap:
+        FileClose(1)
         MsgBox("The 'NReminders.INI' file is either missing or corrupted!", MsgBoxStyle.Exclamation)
         Ans = MsgBox("Would you like to create a default 'NReminders.INI' file?", MsgBoxStyle.Exclamation + MsgBoxStyle.YesNo)
         ' 6 is the Yes answer of MsgBox. The default file is one record with no days set, followed
