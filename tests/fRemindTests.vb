@@ -47,7 +47,7 @@ Public Class fRemindTests
         Loop
     End Sub
 
-    ' Clicks Button in the message box that Action shows, and returns the message.
+    ' Clicks Button in the message box that Action shows, and returns the message (msgbox_text in Mono's MessageBoxForm).
     Function Answer(Button As String, Action As Action) As String
         Dim Message As String = Nothing
         Dim Clicker As New Timer With {.Interval = 200}
