@@ -75,6 +75,21 @@ Public Class fRemindTests
         Assert.InRange((TimeOfDay - CDate(Shown.Groups(1).Value)).TotalSeconds, 0, 2)
     End Sub
 
+    ' Job 2 ends through End, so the program runs in its own process here, and xdotool presses
+    ' Return (OK, Yes, OK) in each message box it shows.
+    <Fact>
+    Sub FirstStartReplacesACorruptRemindersFile()
+        File.WriteAllText("NReminders.ini", "0,0,0,0,0,0,0,""00:00:00"",1,""Unended" & vbCrLf)
+        Using Program = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("mono", """" & Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "GarraRel.exe") & """") With {.UseShellExecute = False})
+            For Press = 1 To 30
+                If Program.WaitForExit(1000) Then Exit For
+                Diagnostics.Process.Start("xdotool", "search --onlyvisible --name GarraRel windowfocus --sync key Return").WaitForExit()
+            Next
+            If Not Program.HasExited Then Program.Kill()
+        End Using
+        Assert.Equal({"0,0,0,0,0,0,0,""00:00:00"",1,""Default Reminder""", "-1"}, Saved())
+    End Sub
+
     <Fact>
     Sub AddAppendsADefaultedReminder()
         Start(Standup)
