@@ -470,7 +470,7 @@ ErrorTrap:
                     If sSound3.Checked = True Then
                         Write(1, 3)
                     End If
-                    WriteLine(1, tDes.Text)
+                    WriteLine(1, Replace(tDes.Text, """", "'"))
 
                 End If
             End If

@@ -120,10 +120,12 @@ Public Class fRemindTests
         Window.cMo.Checked = False
         Window.cFr.Checked = True
         Window.tTime.Text = "07:15:00"
-        Window.tDes.Text = "Gym"
-        Window.Button2.PerformClick()
-        Assert.Equal({"0,0,1,0,1,0,0,""07:15:00"",1,""Gym""", Weekend, "-1"}, Saved())
-        Assert.Equal({"--W-F-- 07:15:00 Gym", "-----SS 10:00:00 Weekend"}, Rows())
+        Window.tDes.Text = "Gym ""A"""
+        ' Written as it stands, the quote left the file unreadable on reload. Answer fails the test
+        ' on the corrupt-file message that would then show, rather than hang on it.
+        Answer("No", AddressOf Window.Button2.PerformClick)
+        Assert.Equal({"0,0,1,0,1,0,0,""07:15:00"",1,""Gym 'A'""", Weekend, "-1"}, Saved())
+        Assert.Equal({"--W-F-- 07:15:00 Gym 'A'", "-----SS 10:00:00 Weekend"}, Rows())
     End Sub
 
     <Fact>
