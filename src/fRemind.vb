@@ -145,9 +145,8 @@ ErrorTrap:
         FileClose(1)
         MsgBox("The 'NReminders.INI' file is either missing or corrupted!", MsgBoxStyle.Exclamation)
         Ans = MsgBox("Would you like to create a default 'NReminders.INI' file?", MsgBoxStyle.Exclamation + MsgBoxStyle.YesNo)
-        ' 6 is the Yes answer of MsgBox. The default file is one record with no days set, followed
-        ' by the end marker.
-        If Ans = 6 Then
+        ' The default file is one record with no days set, followed by the end marker.
+        If Ans = MsgBoxResult.Yes Then
             ' Initilise the 'NReminders.INI'
             FileOpen(1, "NReminders.ini", OpenMode.Output)
             Write(1, 0) 'Mondays
@@ -275,7 +274,7 @@ ErrorTrap:
     Private Sub bEnd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bEnd.Click
         ' The form has no control box. End stops the process at once.
         Ans = MsgBox("WARNING!" & Chr(13) & "This will close the Remind program causing it to no longer remind you." & Chr(13) & "Are you absolutely certain that you want to close it?", MsgBoxStyle.Exclamation + MsgBoxStyle.YesNo)
-        If Ans = 6 Then
+        If Ans = MsgBoxResult.Yes Then
             End
         End If
 
@@ -360,7 +359,7 @@ ErrorTrap:
         ' Checked = 0 compares as False. A record with no days is kept but never raises an alert.
         If cMo.Checked = 0 And cTu.Checked = 0 And cWe.Checked = 0 And cTh.Checked = 0 And cFr.Checked = 0 And cSa.Checked = 0 And cSu.Checked = 0 Then
             Ans = MsgBox("You appear to have selected no days of the week?" & Chr(13) & "Are you sure you want to do that?", MsgBoxStyle.YesNo + MsgBoxStyle.Information)
-            If Ans <> 6 Then
+            If Ans <> MsgBoxResult.Yes Then
                 Exit Sub
             End If
         End If
@@ -381,7 +380,7 @@ ErrorTrap:
         ' Delete a reminder
 
         Ans = MsgBox("Are you sure you want to delete the selected reminder", MsgBoxStyle.YesNo + MsgBoxStyle.Information)
-        If Ans = 6 Then
+        If Ans = MsgBoxResult.Yes Then
             ' Panel1 must be disabled before WriteReminders runs. Otherwise the selected record is
             ' rewritten from the panel instead of being dropped.
             Panel1.Enabled = False
