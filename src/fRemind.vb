@@ -281,13 +281,13 @@ ErrorTrap:
     End Sub
 
     Private Sub ClearEditBox()
-        cMo.Checked = 0
-        cTu.Checked = 0
-        cWe.Checked = 0
-        cTh.Checked = 0
-        cFr.Checked = 0
-        cSa.Checked = 0
-        cSu.Checked = 0
+        cMo.Checked = False
+        cTu.Checked = False
+        cWe.Checked = False
+        cTh.Checked = False
+        cFr.Checked = False
+        cSa.Checked = False
+        cSu.Checked = False
         tTime.Text = "00:00:00"
         tDes.Text = ""
         Panel1.Enabled = False
@@ -356,8 +356,8 @@ ErrorTrap:
             Exit Sub
         End If
 
-        ' Checked = 0 compares as False. A record with no days is kept but never raises an alert.
-        If cMo.Checked = 0 And cTu.Checked = 0 And cWe.Checked = 0 And cTh.Checked = 0 And cFr.Checked = 0 And cSa.Checked = 0 And cSu.Checked = 0 Then
+        ' A record with no days is kept but never raises an alert.
+        If cMo.Checked = False And cTu.Checked = False And cWe.Checked = False And cTh.Checked = False And cFr.Checked = False And cSa.Checked = False And cSu.Checked = False Then
             Ans = MsgBox("You appear to have selected no days of the week?" & Chr(13) & "Are you sure you want to do that?", MsgBoxStyle.YesNo + MsgBoxStyle.Information)
             If Ans <> MsgBoxResult.Yes Then
                 Exit Sub
