@@ -203,19 +203,19 @@ ErrorTrap:
         UkDay = DateTime.Today.DayOfWeek
 
         Select Case UkDay
-            Case 1
+            Case DayOfWeek.Monday
                 UkDayName = "Monday    "
-            Case 2
+            Case DayOfWeek.Tuesday
                 UkDayName = "Tuesday   "
-            Case 3
+            Case DayOfWeek.Wednesday
                 UkDayName = "Wednesday "
-            Case 4
+            Case DayOfWeek.Thursday
                 UkDayName = "Thursday  "
-            Case 5
+            Case DayOfWeek.Friday
                 UkDayName = "Friday    "
-            Case 6
+            Case DayOfWeek.Saturday
                 UkDayName = "Saturday  "
-            Case 0
+            Case DayOfWeek.Sunday
                 UkDayName = "Sunday    "
         End Select
 
@@ -223,33 +223,33 @@ ErrorTrap:
 
         For Cnt = 1 To RemindMax
             Select Case UkDay
-                Case 1 'Mon
+                Case DayOfWeek.Monday
                     ' TimeOfDay and a time-only CDate share the same base date, so this equality
                     ' compares clock time to the whole second.
                     If Mo(Cnt) = 1 And TimeOfDay = CDate(UKTime(Cnt)) Then
                         Alert.Items.Add(UkDayName & " > " & UKTime(Cnt) & " " & Description(Cnt))
                     End If
-                Case 2 'Tue
+                Case DayOfWeek.Tuesday
                     If Tu(Cnt) = 1 And TimeOfDay = CDate(UKTime(Cnt)) Then
                         Alert.Items.Add(UkDayName & " > " & UKTime(Cnt) & " " & Description(Cnt))
                     End If
-                Case 3 'Wed
+                Case DayOfWeek.Wednesday
                     If We(Cnt) = 1 And TimeOfDay = CDate(UKTime(Cnt)) Then
                         Alert.Items.Add(UkDayName & " > " & UKTime(Cnt) & " " & Description(Cnt))
                     End If
-                Case 4 'Thu
+                Case DayOfWeek.Thursday
                     If Th(Cnt) = 1 And TimeOfDay = CDate(UKTime(Cnt)) Then
                         Alert.Items.Add(UkDayName & " > " & UKTime(Cnt) & " " & Description(Cnt))
                     End If
-                Case 5 'Fri
+                Case DayOfWeek.Friday
                     If Fr(Cnt) = 1 And TimeOfDay = CDate(UKTime(Cnt)) Then
                         Alert.Items.Add(UkDayName & " > " & UKTime(Cnt) & " " & Description(Cnt))
                     End If
-                Case 6 'Sat
+                Case DayOfWeek.Saturday
                     If Sa(Cnt) = 1 And TimeOfDay = CDate(UKTime(Cnt)) Then
                         Alert.Items.Add(UkDayName & " > " & UKTime(Cnt) & " " & Description(Cnt))
                     End If
-                Case 0 'Sun
+                Case DayOfWeek.Sunday
                     If Su(Cnt) = 1 And TimeOfDay = CDate(UKTime(Cnt)) Then
                         Alert.Items.Add(UkDayName & " > " & UKTime(Cnt) & " " & Description(Cnt))
                     End If
