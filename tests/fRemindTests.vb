@@ -75,8 +75,8 @@ Public Class fRemindTests
         Assert.InRange((TimeOfDay - CDate(Shown.Groups(1).Value)).TotalSeconds, 0, 2)
     End Sub
 
-    ' Job 2 ends through End, so the program runs in its own process here, and xdotool presses
-    ' Return (OK, Yes, OK) in each message box it shows.
+    ' Replacing a bad file ends through End, so the program runs in its own process here, and
+    ' xdotool presses Return (OK, Yes, OK) in each message box it shows.
     <Fact>
     Sub FirstStartReplacesACorruptRemindersFile()
         File.WriteAllText("NReminders.ini", "0,0,0,0,0,0,0,""00:00:00"",1,""Unended" & vbCrLf)
